@@ -1,0 +1,4 @@
+Partial Class PictureBox_Zoom
+    Inherits System.Windows.Forms.PictureBox
+
+End Class

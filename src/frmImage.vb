@@ -1,0 +1,36 @@
+Imports System.Drawing
+Imports System.Drawing.Drawing2D
+
+Public Class frmImage
+
+    Private MyImage As Bitmap
+    Private Viewer As netPicview
+
+
+    Public Property ImagemEscolhida() As String
+
+
+    Sub Executa()
+        Try
+            Me.MyImage = Bitmap.FromFile(ImagemEscolhida)
+
+            Me.Viewer.Image = MyImage
+
+            ' Megapixels; 4000 x 3000 gives 12, so the zoom becomes 0.6.
+            Dim lw As Single = Me.MyImage.Width * Me.MyImage.Height / 1000000
+            ' At or under 0.75 megapixels CurZoom is left unchanged.
+            If lw > 0.75 Then
+                Me.Viewer.CurZoom = lw / 20
+            End If
+
+        Catch ex As Exception
+        End Try
+
+    End Sub
+
+    Private Sub ImageControl_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Viewer = New netPicview(Me.ImagePanel, Nothing)
+        Me.Viewer.MinZoom = 0.01
+        Me.Viewer.MaxZoom = 40
+    End Sub
+End Class
