@@ -99,8 +99,8 @@ Public Class Form1
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         PastaInicio = Application.StartupPath
-        PhoneImage.ErrorImage = New Bitmap(PastaInicio + "\images\noimage.jpg")
-        PhoneImage.ImageLocation = PastaInicio + "\images\"
+        PhoneImage.ErrorImage = New Bitmap(Path.Combine(PastaInicio, "images", "noimage.jpg"))
+        PhoneImage.ImageLocation = Path.Combine(PastaInicio, "images")
         ' The pins are cleared before LerFicheiro because setting SelectedIndex fills them through
         ' the change handler. PastaInicio must already be set by then.
         Pin1.Text = ""
@@ -192,11 +192,11 @@ Public Class Form1
             End Select
 
             ' Merda keeps the last shown path so the zoom panel can reuse it.
-            Merda = PastaInicio + "\images\" + Combo_Modelos.Text + ".jpg"
+            Merda = Path.Combine(PastaInicio, "images", Combo_Modelos.Text + ".jpg")
             PhoneImage.SizeMode = PictureBoxSizeMode.Zoom
 
             If File.Exists(Merda) = False Then
-                Merda = PastaInicio + "\images\" + "noimage.jpg"
+                Merda = Path.Combine(PastaInicio, "images", "noimage.jpg")
             End If
             PhoneImage.Image = New Bitmap(Merda)
 

@@ -27,6 +27,9 @@ Public Class PictureBox_Zoom
     ' # Points.
     Private Point_1, Point_2 As Point
 
+    ' # Context menu.
+    Friend xContext_Menu As New ContextMenuStrip
+
 #End Region
 
 
@@ -113,6 +116,26 @@ Public Class PictureBox_Zoom
         xSelect_Pen.DashStyle = Drawing2D.DashStyle.Dash
         AddHandler Me.MouseUp, AddressOf PictureBox_Ext_MouseUp
         AddHandler Me.MouseDown, AddressOf PictureBox_Ext_MouseDown
+        xContext_Menu.Items.Add(Text_ZoomIn, Nothing, AddressOf MenuItem_ZoomIn)
+        xContext_Menu.Items.Add(Text_Clear_Selection, Nothing, AddressOf MenuItem_ClearSelection)
+        xContext_Menu.Items.Add(Text_Back_To_Original_Image, Nothing, AddressOf MenuItem_DisplayOriginal_Image)
+    End Sub
+
+    ' # Mouse down event: the left button starts a new selection.
+    Private Sub PictureBox_Ext_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+        If e.Button <> MouseButtons.Left Then Exit Sub
+        Point_1 = e.Location
+        Point_2 = Nothing
+        _Selected_Rectangle = Nothing
+    End Sub
+
+    ' # Mouse up event: the left button ends the selection, the right one opens the menu.
+    Private Sub PictureBox_Ext_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs)
+        If e.Button = MouseButtons.Left Then
+            Point_2 = e.Location
+        ElseIf e.Button = MouseButtons.Right Then
+            xContext_Menu.Show(Me, e.Location)
+        End If
     End Sub
 
 
@@ -204,7 +227,7 @@ Public Class PictureBox_Zoom
         Dim IMG As Drawing.Bitmap
         Dim IMG2 As Drawing.Bitmap
 
-        IMG2 = New Bitmap(Width, Height, PixelFormat.Format64bppArgb)
+        IMG2 = New Bitmap(Width, Height, PixelFormat.Format32bppArgb)
         MyG2 = System.Drawing.Graphics.FromImage(IMG2)
         ' Base painting only, so the selection outline is not copied into the zoomed image.
         MyBase.OnPaint(New PaintEventArgs(MyG2, Bounds))
@@ -214,7 +237,7 @@ Public Class PictureBox_Zoom
         MyG1 = System.Drawing.Graphics.FromImage(IMG)
         ' Stretches the selection to the full control; a 100 x 50 selection on a 400 x 300 control
         ' scales 4 times wide and 6 times high.
-        MyG1.DrawImage(IMG2.Clone(_Selected_Rectangle, PixelFormat.Format64bppArgb), 0, 0, Me.Bounds.Width, Me.Bounds.Height)
+        MyG1.DrawImage(IMG2.Clone(_Selected_Rectangle, PixelFormat.Format32bppArgb), 0, 0, Me.Bounds.Width, Me.Bounds.Height)
         MyG1.Dispose()
         Return IMG
     End Function
