@@ -198,7 +198,9 @@ Public Class Form1
             If File.Exists(Merda) = False Then
                 Merda = Path.Combine(PastaInicio, "images", "noimage.jpg")
             End If
+            Dim Old_Image As Image = PhoneImage.Original_Image
             PhoneImage.Image = New Bitmap(Merda)
+            If Old_Image IsNot Nothing Then Old_Image.Dispose()
 
             Form2.FrmImage1.ImagemEscolhida = Merda
             Form2.FrmImage1.Executa()

@@ -187,11 +187,13 @@ Public Class PictureBox_Zoom
     ' # (Context menu) Zoom image in.
     Private Sub MenuItem_ZoomIn(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Rect As Rectangle = _Selected_Rectangle
-        If Rect.IsEmpty Then Exit Sub
+        If Rect.Width <= 0 OrElse Rect.Height <= 0 Then Exit Sub
 
         ' Set through MyBase, not Image, so xOriginalImage is kept for going back.
+        Dim Old_Image As Image = xSelectedImage
         MyBase.Image = _Get_Selected_Image()
         xSelectedImage = MyBase.Image
+        If Old_Image IsNot Nothing Then Old_Image.Dispose()
 
         Point_1 = Nothing
         Point_2 = Nothing
@@ -237,8 +239,11 @@ Public Class PictureBox_Zoom
         MyG1 = System.Drawing.Graphics.FromImage(IMG)
         ' Stretches the selection to the full control; a 100 x 50 selection on a 400 x 300 control
         ' scales 4 times wide and 6 times high.
-        MyG1.DrawImage(IMG2.Clone(_Selected_Rectangle, PixelFormat.Format32bppArgb), 0, 0, Me.Bounds.Width, Me.Bounds.Height)
+        Using Part As Image = IMG2.Clone(_Selected_Rectangle, PixelFormat.Format32bppArgb)
+            MyG1.DrawImage(Part, 0, 0, Me.Bounds.Width, Me.Bounds.Height)
+        End Using
         MyG1.Dispose()
+        IMG2.Dispose()
         Return IMG
     End Function
 

@@ -12,9 +12,11 @@ Public Class frmImage
 
     Sub Executa()
         Try
+            Dim Old_Image As Bitmap = Me.MyImage
             Me.MyImage = Bitmap.FromFile(ImagemEscolhida)
 
             Me.Viewer.Image = MyImage
+            If Old_Image IsNot Nothing Then Old_Image.Dispose()
 
             ' Megapixels; 4000 x 3000 gives 12, so the zoom becomes 0.6.
             Dim lw As Single = Me.MyImage.Width * Me.MyImage.Height / 1000000

@@ -44,6 +44,14 @@ Public Class PhotoZoomTests
             Box.xContext_Menu.Items(1).PerformClick()
             Box.xContext_Menu.Items(0).PerformClick()
             Assert.True(Box.Original_Image_Displayed)
+
+            ' A drag of under five pixels that ends outside the photo selects nothing to zoom.
+            Mouse(Box, "OnMouseDown", MouseButtons.Left, 10, 10)
+            Cursor.Position = Box.PointToScreen(New Point(12, -20))
+            Mouse(Box, "OnMouseMove", MouseButtons.Left, 12, -20)
+            Mouse(Box, "OnMouseUp", MouseButtons.Left, 12, -20)
+            Box.xContext_Menu.Items(0).PerformClick()
+            Assert.True(Box.Original_Image_Displayed)
         End Using
     End Sub
 End Class
