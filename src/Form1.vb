@@ -17,7 +17,7 @@ Public Class Form1
     Dim HWK() As String
     Dim MT() As String
     Dim PastaInicio As String = ""
-    Dim Merda As String = ""
+    Dim CaminhoFoto As String = ""
 
     Private Sub ProcessarEntradas()
         Dim N As Integer = Linhas.Length - 1
@@ -191,18 +191,18 @@ Public Class Form1
                     Pin7.Text = ""
             End Select
 
-            ' Merda keeps the last shown path so the zoom panel can reuse it.
-            Merda = Path.Combine(PastaInicio, "images", Combo_Modelos.Text + ".jpg")
+            ' CaminhoFoto keeps the last shown path so the zoom panel can reuse it.
+            CaminhoFoto = Path.Combine(PastaInicio, "images", Combo_Modelos.Text + ".jpg")
             PhoneImage.SizeMode = PictureBoxSizeMode.Zoom
 
-            If File.Exists(Merda) = False Then
-                Merda = Path.Combine(PastaInicio, "images", "noimage.jpg")
+            If File.Exists(CaminhoFoto) = False Then
+                CaminhoFoto = Path.Combine(PastaInicio, "images", "noimage.jpg")
             End If
             Dim Old_Image As Image = PhoneImage.Original_Image
-            PhoneImage.Image = New Bitmap(Merda)
+            PhoneImage.Image = New Bitmap(CaminhoFoto)
             If Old_Image IsNot Nothing Then Old_Image.Dispose()
 
-            Form2.FrmImage1.ImagemEscolhida = Merda
+            Form2.FrmImage1.ImagemEscolhida = CaminhoFoto
             Form2.FrmImage1.Executa()
 
         Catch ex As Exception
@@ -238,7 +238,7 @@ Public Class Form1
             ' The offset places Form2 beside the main window. A window at (100, 50) puts Form2 at
             ' (500, 42).
             Form2.Location = New Point(Me.Location.X + 400, Me.Location.Y - 8)
-            Form2.FrmImage1.ImagemEscolhida = Merda
+            Form2.FrmImage1.ImagemEscolhida = CaminhoFoto
             Form2.Show()
         End If
     End Sub
@@ -247,7 +247,7 @@ Public Class Form1
         If CheckBox1.Checked = True Then
             Form2.StartPosition = FormStartPosition.Manual
             Form2.Location = New Point(Me.Location.X + 400, Me.Location.Y - 8)
-            Form2.FrmImage1.ImagemEscolhida = Merda
+            Form2.FrmImage1.ImagemEscolhida = CaminhoFoto
             Form2.Show()
             Combo_Modelos.Focus()
         Else
