@@ -93,7 +93,7 @@ Public Class Form1
         Catch ex As Exception
             ' Any exception ends up here, including one from a malformed line, so the "not found"
             ' message can have other causes.
-            MsgBox("File list.txt was not found" + Chr(13) + "Software will close", MsgBoxStyle.Critical, "Error")
+            MsgBox("File list.txt was not found" + vbCr + "Software will close", MsgBoxStyle.Critical, "Error")
             End
         End Try
     End Sub
