@@ -214,7 +214,7 @@ Public Class Form1
         Dim temp As Integer = Combo_Modelos.SelectedIndex
         Combo_Modelos.SelectedIndex = temp
         Text_Cable.Text = NumeroCabo(Combo_Modelos.SelectedIndex)
-        PhotoNumeroCabo.Text = "Cable n.º " + NumeroCabo(Combo_Modelos.SelectedIndex).ToString
+        PhotoNumeroCabo.Text = "Cable n.º " + NumeroCabo(Combo_Modelos.SelectedIndex)
         Text_UFS.Text = HWK(Combo_Modelos.SelectedIndex)
         Text_MT.Text = MT(Combo_Modelos.SelectedIndex)
         EscolheImagens()
