@@ -18,11 +18,11 @@ Public Class frmImage
             Me.Viewer.Image = MyImage
             If Old_Image IsNot Nothing Then Old_Image.Dispose()
 
-            ' Megapixels; 4000 x 3000 gives 12, so the zoom becomes 0.6.
-            Dim lw As Single = Me.MyImage.Width * Me.MyImage.Height / 1000000
+            ' 4000 x 3000 gives 12 megapixels, so the zoom becomes 0.6.
+            Dim Megapixels As Single = Me.MyImage.Width * Me.MyImage.Height / 1000000
             ' At or under 0.75 megapixels CurZoom is left unchanged.
-            If lw > 0.75 Then
-                Me.Viewer.CurZoom = lw / 20
+            If Megapixels > 0.75 Then
+                Me.Viewer.CurZoom = Megapixels / 20
             End If
 
         Catch ex As Exception
