@@ -222,8 +222,7 @@ Public Class PictureBox_Zoom
     Friend Function _Get_Selected_Image() As Image
         If (MyBase.Image Is Nothing) Then Return Nothing
 
-        Dim Rectangle As Rectangle = _Selected_Rectangle
-        If (Rectangle.IsEmpty) Then Return Nothing
+        If (_Selected_Rectangle.IsEmpty) Then Return Nothing
         Dim MyG1 As Drawing.Graphics
         Dim MyG2 As Drawing.Graphics
         Dim IMG As Drawing.Bitmap
