@@ -1,6 +1,5 @@
 ''' <summary>
-''' Jobs 1, 3 and 4: the start, choosing a model, Connector View, and the rules of list.txt that
-''' they rest on.
+''' The start, choosing a model, Connector View, and the rules of list.txt that they rest on.
 ''' </summary>
 Public Class MainWindowTests
 

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Job 5: selecting part of the phone photo, zooming into it, and the way back.
+''' Selecting part of the phone photo, zooming into it, and the way back.
 ''' </summary>
 Public Class PhotoZoomTests
 

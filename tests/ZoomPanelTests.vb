@@ -1,5 +1,5 @@
 ''' <summary>
-''' Jobs 6 and 7: the Extra Zoom Panel beside the main window, and the viewer in it.
+''' The Extra Zoom Panel beside the main window, and the viewer in it.
 ''' </summary>
 Public Class ZoomPanelTests
 
