@@ -15,6 +15,9 @@ Module Helpers
         Directory.CreateDirectory(Folder)
         File.WriteAllLines(Path.Combine(Folder, "list.txt"), Lines)
         Environment.CurrentDirectory = Folder
+        ' Starts Mono's timer thread now: the runner's first delay after the last test would start it
+        ' while Mono shuts down, and that aborts the process at random.
+        Threading.Tasks.Task.Delay(1).Wait()
         Dim Main As New Form1
         Main.Show()
         Return Main
